@@ -24,20 +24,36 @@ Partial Public Class LabelMaker
         AllowSelect = False
     End Sub
 
+    Private Sub TextBox64_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox64.TextChanged
+        If TextBox64.Text = "" Or AllowSelect = False Then Exit Sub
+        ShowSuggestions(ListBox4, dbQuery("select geog from geog where geog like ? order by geog", Trim(TextBox64.Text) & "%"))
+    End Sub
+
+    Private Sub TextBox64_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox64.KeyDown
+        If e.KeyCode = Keys.Down Then
+            ListBox4.Focus()
+            ListBox4.SelectedIndex = 0
+        End If
+    End Sub
+
     Private Sub TextBox65_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox65.TextChanged
         If TextBox65.Text = "" Then Exit Sub
         ' Single quotes are doubled to keep the SQL literal intact, and the trailing % makes this
         ' a prefix match on the trimmed text.
-        Dim dtCollector As DataTable = dbQuery("select coll from collector where coll like '" & Replace(Trim(TextBox65.Text), "'", "''") & "%' order by coll")
-        If dtCollector.Rows.Count > 0 Then
-            ListBox5.Items.Clear()
-            For Each rcollector As DataRow In dtCollector.Rows
-                ListBox5.Items.Add(rcollector(0))
+        ShowSuggestions(ListBox5, dbQuery("select coll from collector where coll like '" & Replace(Trim(TextBox65.Text), "'", "''") & "%' order by coll"))
+    End Sub
+
+    ' Lists the names found under a box, or hides the list when there are none.
+    Private Sub ShowSuggestions(ByVal list As ListBox, ByVal dtNames As DataTable)
+        If dtNames.Rows.Count > 0 Then
+            list.Items.Clear()
+            For Each rName As DataRow In dtNames.Rows
+                list.Items.Add(rName(0))
             Next
-            ListBox5.Visible = True
-            ListBox5.Height = 200
+            list.Visible = True
+            list.Height = 200
         Else
-            ListBox5.Visible = False
+            list.Visible = False
         End If
     End Sub
 
@@ -75,25 +91,17 @@ Partial Public Class LabelMaker
         ' AllowSelect is True only after the box gains focus and goes False once a suggestion is
         ' picked, so text set by a pick does not reopen the list.
         If TextBox59.Text = "" Or AllowSelect = False Then Exit Sub
-        Dim dtCollector As DataTable = dbQuery("select family from family where family like '" & Replace(Trim(TextBox59.Text), "'", "''") & "%' order by family")
-        If dtCollector.Rows.Count > 0 Then
-            ListBox6.Items.Clear()
-            For Each rcollector As DataRow In dtCollector.Rows
-                ListBox6.Items.Add(rcollector(0))
-            Next
-            ListBox6.Visible = True
-            ListBox6.Height = 200
-        Else
-            ListBox6.Visible = False
-        End If
+        ShowSuggestions(ListBox6, dbQuery("select family from family where family like '" & Replace(Trim(TextBox59.Text), "'", "''") & "%' order by family"))
     End Sub
 
-    Private Sub TextBox59_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox59.Enter
+    Private Sub TextBox59_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox59.Enter, TextBox64.Enter
         AllowSelect = True
     End Sub
 
     Private Sub TextBox59_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox59.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(13) And Not ListBox6.Visible Then
+            TextBox55.Focus()
+        ElseIf e.KeyChar = ChrW(13) Then
             ListBox6.Focus()
             ListBox6.SelectedIndex = 0
         End If
@@ -113,6 +121,7 @@ Partial Public Class LabelMaker
         TextBox59.Text = ListBox6.SelectedItem
         ListBox6.Visible = False
         AllowSelect = False
+        TextBox55.Focus()
     End Sub
 
     Private Sub ListBox6_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox6.MouseClick
@@ -123,17 +132,7 @@ Partial Public Class LabelMaker
 
     Private Sub TextBox27_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox27.TextChanged
         If TextBox27.Text = "" Or AllowSelect = False Then Exit Sub
-        Dim dtSp As DataTable = dbQuery("select sp from species where sp like '" & Replace(Trim(TextBox27.Text), "'", "''") & "%' order by sp")
-        If dtSp.Rows.Count > 0 Then
-            ListBox1.Items.Clear()
-            For Each rcollector As DataRow In dtSp.Rows
-                ListBox1.Items.Add(rcollector(0))
-            Next
-            ListBox1.Visible = True
-            ListBox1.Height = 200
-        Else
-            ListBox1.Visible = False
-        End If
+        ShowSuggestions(ListBox1, dbQuery("select sp from species where sp like '" & Replace(Trim(TextBox27.Text), "'", "''") & "%' order by sp"))
     End Sub
 
     Private Sub TextBox27_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox27.Enter
@@ -241,9 +240,49 @@ Partial Public Class LabelMaker
         pos = DataGridView4.Item(4, DataGridView4.CurrentCell.RowIndex).Value
     End Sub
 
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        dbQuery("insert into iden(学名,鉴定人,鉴定日期,份数) values(?,?,?,?)", TextBox27.Text, TextBox28.Text, TextBox3.Text, Num2.Value)
+        getIdenLabel()
+    End Sub
+
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        ' pos is the id of the record last clicked in DataGridView4.
+        dbQuery("update iden set 学名=?,鉴定人=?,鉴定日期=?,份数=? where id=?", TextBox27.Text, TextBox28.Text, TextBox3.Text, Num2.Value, pos)
+        getIdenLabel()
+    End Sub
+
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+        dbQuery("delete from iden where id=?", pos)
+        getIdenLabel()
+    End Sub
+
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
+        If MessageBox.Show("确定要删除全部鉴定记录吗?", "全部删除", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.No Then Exit Sub
+        dbQuery("delete from iden")
+        getIdenLabel()
+    End Sub
+
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        If DataGridView4.CurrentRow Is Nothing Then Exit Sub
+        ChooseIden(DataGridView4.CurrentRow.Index)
+    End Sub
+
+    Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
+        dtIden.Clear()
+        Label37.Text = DataGridView5.RowCount
+    End Sub
+
     Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
         On Error Resume Next
         dtIden.Clear()
+        Dim I As Integer
+        For I = 0 To DataGridView4.Rows.Count - 1
+            ChooseIden(I)
+        Next
+    End Sub
+
+    ' Adds row I of DataGridView4 to the print list, dtIden.
+    Private Sub ChooseIden(ByVal I As Integer)
         ' Clear removes rows but keeps columns, so the four columns are added only on the first
         ' call.
         If dtIden.Columns.Count = 0 Then
@@ -252,16 +291,13 @@ Partial Public Class LabelMaker
             dtIden.Columns.Add("鉴定日期")
             dtIden.Columns.Add("份数")
         End If
-        Dim I As Integer
         Dim row0 As DataRow
-        For I = 0 To DataGridView4.Rows.Count - 1
-            row0 = dtIden.NewRow
-            row0(0) = DataGridView4.Item(0, I).Value
-            row0(1) = DataGridView4.Item(1, I).Value
-            row0(2) = DataGridView4.Item(2, I).Value
-            row0(3) = DataGridView4.Item(3, I).Value
-            dtIden.Rows.Add(row0)
-        Next
+        row0 = dtIden.NewRow
+        row0(0) = DataGridView4.Item(0, I).Value
+        row0(1) = DataGridView4.Item(1, I).Value
+        row0(2) = DataGridView4.Item(2, I).Value
+        row0(3) = DataGridView4.Item(3, I).Value
+        dtIden.Rows.Add(row0)
         DataGridView5.DataSource = dtIden
         ' Button21 reads this count and refuses to print while it is "0".
         Label37.Text = DataGridView5.RowCount
@@ -278,8 +314,26 @@ Partial Public Class LabelMaker
             Exit Sub
         End If
         Cursor.Current = Cursors.WaitCursor
+        Dim objReport As rptIdenLabel2 = IdenLabelReport()
+        Cursor.Current = Cursors.Default
+        ' Prints one copy, uncollated, from page 1 to page 1.
+        objReport.PrintToPrinter(1, False, 1, 1)
+    End Sub
 
+    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
+        If Label37.Text = "0" Then
+            MsgBox("您还未选择要打印的标签")
+            Exit Sub
+        End If
+        Cursor.Current = Cursors.WaitCursor
         Dim frmReports As bsdLabelReports = New bsdLabelReports
+        frmReports.ReportView1.ReportSource = IdenLabelReport()
+        Cursor.Current = Cursors.Default
+        frmReports.Show()
+    End Sub
+
+    ' The identification labels of the print list: 份数 labels for each record.
+    Private Function IdenLabelReport() As rptIdenLabel2
         ' rpiden is emptied first so the report holds only the rows of this print run.
         dbQuery("delete * from rpiden")
         Dim I, j As Integer
@@ -294,10 +348,8 @@ Partial Public Class LabelMaker
 
         Dim objReport As rptIdenLabel2 = New rptIdenLabel2
         objReport.SetDataSource(dt)
-        Cursor.Current = Cursors.Default
-        ' Prints one copy, uncollated, from page 1 to page 1.
-        objReport.PrintToPrinter(1, False, 1, 1)
-    End Sub
+        Return objReport
+    End Function
 
     Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click
         ' FileName2 is set only by Button26.
@@ -382,6 +434,13 @@ Partial Public Class LabelMaker
         FileName2 = OpenFileDialog1.FileName
     End Sub
 
+    Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
+        OpenFileDialog1.Filter = "Microsoft Excel files(*.xls)|*.xls;*.xlsx"
+        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.FileName = "" Then Exit Sub
+        FileName = OpenFileDialog1.FileName
+    End Sub
+
     Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
         OpenFileDialog1.Filter = "Excel files |*.xlsx;*.xls"
         OpenFileDialog1.ShowDialog()
@@ -400,7 +459,7 @@ Partial Public Class LabelMaker
         Dim oleDap As OleDbDataAdapter
         Dim dS As DataSet
         Dim strConn As String
-        strConn = " Provider = Microsoft.Jet.OLEDB.4.0 ; Data Source =" & FileName3 & ";Excel 12.0;HDR=yes"
+        strConn = " Provider = Microsoft.Jet.OLEDB.4.0 ; Data Source =" & FileName3 & ";Extended Properties=""Excel 12.0;HDR=yes"""
         oleConn = New OleDbConnection(strConn)
         Dim tableName As String = GetExcelTableNames(FileName3)
         strSQL = "SELECT * FROM [" & tableName & "]"
@@ -435,8 +494,24 @@ Partial Public Class LabelMaker
         End Try
     End Sub
 
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
+        With SaveFileDialog1
+            .Title = "指定导出文件的路径和文件名"
+            .DefaultExt = "xls"
+            .Filter = "Microsoft Excel files(*.xls)|*.xls"
+            .CreatePrompt = False
+            .OverwritePrompt = True
+        End With
+        If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        ' The headers are the collection import's field names, so the file imports again.
+        Dim xls As New ExcelFile
+        xls.Worksheets.Add("采集记录").InsertDataTable(dbQuery("select 采集人,采集号,采集日期,产地,生境,海拔,经纬度,科名,学名,俗名,习性,标本份数,备注 from collhis"), "A1", True)
+        xls.SaveXls(SaveFileDialog1.FileName)
+        MessageBox.Show("数据已导出!")
+    End Sub
+
     Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
-        Dim strdbname As String = "c:\easylabels\label.mdb"
+        Dim strdbname As String = costr
         Dim strTempDBName As String
         With SaveFileDialog1
             .CheckPathExists = True
@@ -468,7 +543,7 @@ Partial Public Class LabelMaker
         strTempDBName = OpenFileDialog1.FileName
         If strTempDBName = "" Then Exit Sub
         ' Replaces the working database file in place with the chosen backup.
-        File.Copy(strTempDBName, "c:\easylabels\label.mdb", True)
+        File.Copy(strTempDBName, costr, True)
 
         MessageBox.Show("数据已恢复!")
     End Sub

@@ -5,6 +5,14 @@ Imports Microsoft.Office.Interop
 Partial Public Class LabelMaker
     Inherits System.Windows.Forms.Form
 
+    ' The working database: LabelMaker_Load copies Label.mdb here on first run.
+    Dim costr As String = "c:\EasyLabels\label.mdb"
+    Dim dtColl As DataTable, dtCollC As New DataTable, dtIden As New DataTable
+    Dim AllowSelect As Boolean
+    Dim pos As Integer
+    Dim t1, t2 As String
+    Dim FileName, FileName2, FileName3 As String
+
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         If TextBox65.Text = "" Or TextBox66.Text = "" Then
             MessageBox.Show("采集人和采集号为必填项")
@@ -55,8 +63,31 @@ Partial Public Class LabelMaker
         End If
         If MessageBox.Show("显示预览需要较长时间请您耐心等候,要继续吗?", "打印预览", MessageBoxButtons.YesNo) = DialogResult.No Then Exit Sub
         Cursor.Current = Cursors.WaitCursor
-        Dim drC As DataRow, dt As DataTable, i As Integer
         Dim reports As New bsdLabelReports
+        reports.ReportView1.ReportSource = CollLabelReport()
+        Cursor.Current = Cursors.Default
+        reports.Show()
+    End Sub
+
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
+        If Label21.Text = "0" Then
+            MsgBox("您还未选择要打印的标签")
+            Exit Sub
+        End If
+        If MessageBox.Show("确定要打印吗?", "打印", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.No Then Exit Sub
+        Cursor.Current = Cursors.WaitCursor
+        Dim crpt As ReportDocument = CollLabelReport()
+        Cursor.Current = Cursors.Default
+        crpt.PrintToPrinter(1, False, 0, 0)
+    End Sub
+
+    ''' <summary>
+    ''' The collection labels of the chosen records (dtCollC) in the Chinese or the English report,
+    ''' the two heading texts as its parameters.
+    ''' </summary>
+    Private Function CollLabelReport() As ReportDocument
+        On Error Resume Next
+        Dim drC As DataRow, dt As DataTable, i As Integer
         ' coll is a scratch table that feeds the report, so it is emptied before every preview.
         dbQuery("delete from coll")
         dt = New DataTable
@@ -80,30 +111,86 @@ Partial Public Class LabelMaker
         End If
         dt.Clear()
         dt = dbQuery("select *  from coll")
+        Dim crpt As ReportDocument
         If RadioButton1.Checked = True Then
-
-            Dim crpt As New chCollLabel_C
-
-            crpt.SetDataSource(dt)
-            reports.ReportView1.ReportSource = crpt
-            Cursor.Current = Cursors.Default
-
-            ' Parameters 0 and 1 are the two label heading texts, the same ones saved on closing.
-            crpt.SetParameterValue(0, TextBox33.Text)
-            crpt.SetParameterValue(1, TextBox32.Text)
-            reports.Show()
+            crpt = New chCollLabel_C
         Else
-            Dim crpt As New EnCollLabel
-
-            crpt.SetDataSource(dt)
-            reports.ReportView1.ReportSource = crpt
-            Cursor.Current = Cursors.Default
-
-            crpt.SetParameterValue(0, TextBox33.Text)
-            crpt.SetParameterValue(1, TextBox32.Text)
-            reports.Show()
+            crpt = New EnCollLabel
         End If
+        crpt.SetDataSource(dt)
+        ' Parameters 0 and 1 are the two label heading texts, the same ones saved on closing.
+        crpt.SetParameterValue(0, TextBox33.Text)
+        crpt.SetParameterValue(1, TextBox32.Text)
+        Return crpt
+    End Function
 
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
+        ' Matched as Button3 matches its own fields, the values bound to the ? placeholders.
+        Dim where As String = "", values As New List(Of Object)
+        If TextBox12.Text <> "" Then
+            where += " and 采集人 like ?"
+            values.Add("%" + Trim(TextBox12.Text) + "%")
+        End If
+        If TextBox15.Text <> "" Then
+            where += " and 采集号 = ?"
+            values.Add(Trim(TextBox15.Text))
+        End If
+        If TextBox13.Text <> "" Then
+            where += " and 采集日期 like ?"
+            values.Add(Trim(TextBox13.Text) + "%")
+        End If
+        If TextBox16.Text <> "" Then
+            where += " and 产地 like ?"
+            values.Add(Trim(TextBox16.Text) + "%")
+        End If
+        If TextBox14.Text <> "" Then
+            where += " and 科名 = ?"
+            values.Add(Trim(TextBox14.Text))
+        End If
+        Dim sql As String = "select 采集号,采集人 from collhis"
+        If where <> "" Then sql += " where " + Replace(where, "and ", "", 1, 1)
+        If CheckBox1.Checked Then sql += " order by 采集号"
+        Me.DataGridView2.DataSource = dbQuery(sql, values.ToArray())
+        Label20.Text = DataGridView2.RowCount
+    End Sub
+
+    ' dtCollC, the chosen list, holds a 采集号 once; 采集号 comes first, as CollLabelReport reads it.
+    Private Sub ChooseColl(ByVal row As DataGridViewRow)
+        If dtCollC.Columns.Count = 0 Then
+            dtCollC.Columns.Add("采集号")
+            dtCollC.Columns.Add("采集人")
+            dtCollC.PrimaryKey = New DataColumn() {dtCollC.Columns(0)}
+        End If
+        If dtCollC.Rows.Find(row.Cells(0).Value) Is Nothing Then dtCollC.Rows.Add(row.Cells(0).Value, row.Cells(1).Value)
+    End Sub
+
+    Private Sub ShowCollC()
+        DataGridView3.DataSource = dtCollC
+        Label21.Text = dtCollC.Rows.Count
+    End Sub
+
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        If DataGridView2.CurrentRow Is Nothing Then Exit Sub
+        ChooseColl(DataGridView2.CurrentRow)
+        ShowCollC()
+    End Sub
+
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        For Each row As DataGridViewRow In DataGridView2.Rows
+            ChooseColl(row)
+        Next
+        ShowCollC()
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        If DataGridView3.CurrentRow Is Nothing Then Exit Sub
+        dtCollC.Rows.Remove(dtCollC.Rows.Find(DataGridView3.CurrentRow.Cells(0).Value))
+        ShowCollC()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        dtCollC.Clear()
+        ShowCollC()
     End Sub
 
     Private Sub LabelMaker_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -111,7 +198,7 @@ Partial Public Class LabelMaker
         Me.SkinEngine1.SkinFile = "DiamondBlue.ssk"
         Dim strDirectory, strFile As String
         strDirectory = System.IO.Directory.GetCurrentDirectory()
-        strFile = strDirectory + "\easylabels-help.rtf"
+        strFile = Path.Combine(strDirectory, "easylabels-help.rtf")
         Me.RichTextBox2.LoadFile(strFile, RichTextBoxStreamType.RichText)
         Me.RichTextBox1.Text = "    可导入EXCEL文件，数据表首行为字段名；字段名与下列名称相同的数据才能导入，顺序可以不同。" + vbCrLf + "字段名：采集人,采集号,采集日期,产地,生境,海拔,经纬度,科名,学名,俗名,习性,标本份数,备注。"
         Me.RichTextBox3.Text = vbCrLf + "    可导入EXCEL文件，数据表首行为字段名，必须包括学名、鉴定人和鉴定日期三个字段。注意EXCEL数据表中每列的数据类型应保持一致，否则有些数据将无法导入。"
@@ -173,14 +260,12 @@ Partial Public Class LabelMaker
         If Tab1.SelectedTab.TabIndex = 0 Then
             Dim dt As New DataTable
             dt = dbQuery("select 学名,鉴定人,鉴定日期,份数,id from iden  order by 学名")
-            If dt.Rows.Count > 0 Then
-                ' Set before binding the grid.
-                AllowSelect = False
-                DataGridView4.DataSource = dt
-                Label35.Text = DataGridView4.RowCount
-                ' Column 4 is id, which is fetched for row identity but not shown.
-                DataGridView4.Columns.Item(4).Visible = False
-            End If
+            ' Set before binding the grid.
+            AllowSelect = False
+            DataGridView4.DataSource = dt
+            Label35.Text = DataGridView4.RowCount
+            ' Column 4 is id, which is fetched for row identity but not shown.
+            DataGridView4.Columns.Item(4).Visible = False
         End If
 
     End Function
@@ -188,13 +273,16 @@ Partial Public Class LabelMaker
     ''' <summary>
     ''' A new connection is built per call, and Fill opens and closes it itself. Statements that
     ''' return no row set (insert, delete) leave ds without tables, so the result is Nothing and
-    ''' callers ignore it.
+    ''' callers ignore it. The values are bound in order to the ? placeholders of str.
     ''' </summary>
-    Public Function dbQuery(ByVal str As String) As DataTable
+    Public Function dbQuery(ByVal str As String, ByVal ParamArray values() As Object) As DataTable
         On Error Resume Next
         Dim myConn As New System.Data.OleDb.OleDbConnection
         myConn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & costr
         Dim adapter As New System.Data.OleDb.OleDbDataAdapter(str, myConn)
+        For Each value As Object In values
+            adapter.SelectCommand.Parameters.AddWithValue("?", value)
+        Next
         Dim ds As New DataSet()
         adapter.Fill(ds)
         Return ds.Tables(0)
@@ -279,6 +367,18 @@ Partial Public Class LabelMaker
         End If
     End Sub
 
+    Private Sub TextBox64_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox64.KeyPress
+        If e.KeyChar = Chr(13) Then
+            Me.TextBox63.Focus()
+        End If
+    End Sub
+
+    Private Sub TextBox58_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox58.KeyPress
+        If e.KeyChar = Chr(13) Then
+            Me.TextBox59.Focus()
+        End If
+    End Sub
+
     Private Sub TextBox63_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox63.KeyPress
         If e.KeyChar = Chr(13) Then
             Me.TextBox62.Focus()
@@ -337,9 +437,7 @@ Partial Public Class LabelMaker
 
     Private Sub LabelMaker_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         On Error Resume Next
-        ' The name differs in case from the one read on load, but Windows file names ignore case,
-        ' so it is the same file.
-        Dim fp As New StreamWriter("LabelConfig.cg")
+        Dim fp As New StreamWriter("labelconfig.cg")
         fp.Write(Me.TextBox33.Text + "#" + Me.TextBox32.Text)
         fp.Close()
 
@@ -522,6 +620,27 @@ Partial Public Class LabelMaker
         Me.TextBox22.Text = dt.Rows(0)("学名")
         Me.TextBox24.Text = dt.Rows(0)("备注")
         Me.TextBox26.Text = dt.Rows(0)("标本份数")
+    End Sub
+
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
+        ' The record is the one whose collection number the read-only TextBox10 shows.
+        dbQuery("update collhis set 采集人=?,采集日期=?,产地=?,海拔=?,生境=?,习性=?,经纬度=?,俗名=?,科名=?,学名=?,备注=?,标本份数=? where 采集号=?", _
+          TextBox9.Text, TextBox7.Text, TextBox8.Text, TextBox17.Text, TextBox19.Text, TextBox23.Text, TextBox18.Text, _
+          TextBox21.Text, TextBox20.Text, TextBox22.Text, TextBox24.Text, TextBox26.Text, TextBox10.Text)
+        MessageBox.Show("变更已保存")
+        Button3_Click_1(sender, e)
+    End Sub
+
+    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
+        If MessageBox.Show("确定要删除采集号为" & TextBox10.Text & "的记录吗?", "删除当前记录", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.No Then Exit Sub
+        dbQuery("delete from collhis where 采集号=?", TextBox10.Text)
+        Button3_Click_1(sender, e)
+    End Sub
+
+    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
+        If MessageBox.Show("确定要删除所有采集记录吗?", "删除所有记录", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.No Then Exit Sub
+        dbQuery("delete from collhis")
+        Button3_Click_1(sender, e)
     End Sub
 
 End Class
