@@ -207,6 +207,9 @@ Partial Public Class LabelMaker
         Me.RichTextBox6.Text = "    执行整个数据库的备份与恢复，执行恢复操作后现有数据将被覆盖。"
         Me.DateTimePicker4.Value = Today
         Me.DateTimePicker1.Value = Today
+        ' Mono's DateTimePicker never raises CloseUp, so a picked date also comes through ValueChanged.
+        AddHandler DateTimePicker4.ValueChanged, AddressOf DateTimePicker4_CloseUp
+        AddHandler DateTimePicker1.ValueChanged, AddressOf DateTimePicker1_CloseUp
         '读取设置信息
         If File.Exists("labelconfig.cg") Then
             Dim fp As StreamReader

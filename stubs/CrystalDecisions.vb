@@ -86,6 +86,7 @@ Namespace Global.CrystalDecisions.Windows.Forms
         Public Sub New()
             Multiline = True
             [ReadOnly] = True
+            WordWrap = False
             ScrollBars = System.Windows.Forms.ScrollBars.Both
         End Sub
 

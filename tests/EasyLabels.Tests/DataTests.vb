@@ -68,7 +68,7 @@ Public Class DataTests
         Using s As New Session()
             s.AddRecord("A-1", "张三", "2023-04-01", "云南昆明", "Rosaceae")
             Dim backup As String = Path.Combine(s.Folder, "backup.mdb")
-            s.Click("Button31", backup, DialogResult.Yes)
+            s.Click("Button31", backup, DialogResult.OK)
             Assert.Equal("数据已备份!", s.Messages.Last())
             s.Query("delete from collhis")
             s.Click("Button29", backup)

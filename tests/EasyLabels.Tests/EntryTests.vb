@@ -30,7 +30,6 @@ Public Class EntryTests
             Dim picker As DateTimePicker = s.Find(Of DateTimePicker)("DateTimePicker4")
             s.ShowTab(picker)
             picker.Value = New Date(2024, 5, 1)
-            Session.Raise(picker, "OnCloseUp", EventArgs.Empty)
             Assert.Equal(CStr(New Date(2024, 5, 1)), s.Text("TextBox25"))
             s.Type("TextBox65", "王五")
             s.Type("TextBox64", "云南")

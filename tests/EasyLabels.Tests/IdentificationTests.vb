@@ -27,7 +27,6 @@ Public Class IdentificationTests
             s.Query("insert into species(sp,family) values('Rosa chinensis','Rosaceae')")
             Dim picker As DateTimePicker = s.Find(Of DateTimePicker)("DateTimePicker1")
             picker.Value = New Date(2024, 7, 8)
-            Session.Raise(picker, "OnCloseUp", EventArgs.Empty)
             Assert.Equal(CStr(New Date(2024, 7, 8)), s.Text("TextBox3"))
             s.Type("TextBox27", "Rosa")
             Dim list As ListBox = s.Find(Of ListBox)("ListBox1")

@@ -16,8 +16,12 @@ Friend Class Session
     Public ReadOnly Form As LabelMaker
     Public ReadOnly Messages As New List(Of String)
     Private ReadOnly answers As New Queue(Of Object)
+    Private ReadOnly answered As New HashSet(Of Form)
+    Private deadline As Date
     Private WithEvents timer As New Timer With {.Interval = 50}
 
+    ' The folders are kept: Mono's file dialog opens in the last folder used, and refuses to work
+    ' in one that no longer exists.
     Public Sub New(Optional ByVal folder As String = Nothing)
         If folder Is Nothing Then
             folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
@@ -32,6 +36,7 @@ Friend Class Session
         Form.Show()
         Application.DoEvents()
     End Sub
+
 
     Public Function Find(Of T As Control)(ByVal name As String) As T
         Return CType(Form.Controls.Find(name, True).Single(), T)
@@ -67,6 +72,7 @@ Friend Class Session
         For Each answer As Object In answers
             Me.answers.Enqueue(answer)
         Next
+        deadline = Date.Now.AddSeconds(20)
         timer.Start()
         Try
             button.PerformClick()
@@ -140,6 +146,15 @@ Friend Class Session
     Private Sub AnswerModalForm() Handles timer.Tick
         Dim modal As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal)
         If modal Is Nothing Then Return
+        If Date.Now > deadline Then
+            ' A form that the answers did not close is cancelled, so that the test fails, not hangs.
+            Messages.Add("no answer: " & modal.Text)
+            modal.DialogResult = DialogResult.Cancel
+            Return
+        End If
+        If answered.Contains(modal) Then Return
+        answered.Add(modal)
+        AddHandler modal.VisibleChanged, AddressOf ForgetWhenHidden
         Dim message As FieldInfo = modal.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
         If message IsNot Nothing AndAlso modal.Controls.OfType(Of Button)().Count() = 1 Then
             Messages.Add(message.GetValue(modal))
@@ -153,6 +168,14 @@ Friend Class Session
             nameBox.Text = answers.Dequeue()
             modal.BeginInvoke(New MethodInvoker(AddressOf CType(modal.AcceptButton, Button).PerformClick))
         End If
+    End Sub
+
+    ' Mono shows a file dialog's form again on the next ShowDialog, which is then answered anew.
+    Private Sub ForgetWhenHidden(ByVal sender As Object, ByVal e As EventArgs)
+        Dim modal As Form = sender
+        If modal.Visible Then Return
+        answered.Remove(modal)
+        RemoveHandler modal.VisibleChanged, AddressOf ForgetWhenHidden
     End Sub
 
     Private Shared Function AllControls(ByVal parent As Control) As IEnumerable(Of Control)
