@@ -99,11 +99,14 @@ Partial Public Class LabelMaker
     End Sub
 
     Private Sub TextBox59_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox59.KeyPress
-        If e.KeyChar = ChrW(13) And Not ListBox6.Visible Then
-            TextBox55.Focus()
-        ElseIf e.KeyChar = ChrW(13) Then
-            ListBox6.Focus()
-            ListBox6.SelectedIndex = 0
+        If e.KeyChar = ChrW(13) Then
+            ' Into the suggestions while they show, else on to the next field.
+            If ListBox6.Visible Then
+                ListBox6.Focus()
+                ListBox6.SelectedIndex = 0
+            Else
+                TextBox55.Focus()
+            End If
         End If
     End Sub
 
@@ -265,11 +268,12 @@ Partial Public Class LabelMaker
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         If DataGridView4.CurrentRow Is Nothing Then Exit Sub
         ChooseIden(DataGridView4.CurrentRow.Index)
+        ShowIden()
     End Sub
 
     Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         dtIden.Clear()
-        Label37.Text = DataGridView5.RowCount
+        ShowIden()
     End Sub
 
     Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
@@ -279,6 +283,7 @@ Partial Public Class LabelMaker
         For I = 0 To DataGridView4.Rows.Count - 1
             ChooseIden(I)
         Next
+        ShowIden()
     End Sub
 
     ' Adds row I of DataGridView4 to the print list, dtIden.
@@ -298,6 +303,9 @@ Partial Public Class LabelMaker
         row0(2) = DataGridView4.Item(2, I).Value
         row0(3) = DataGridView4.Item(3, I).Value
         dtIden.Rows.Add(row0)
+    End Sub
+
+    Private Sub ShowIden()
         DataGridView5.DataSource = dtIden
         ' Button21 reads this count and refuses to print while it is "0".
         Label37.Text = DataGridView5.RowCount
