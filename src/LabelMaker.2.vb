@@ -16,12 +16,14 @@ Partial Public Class LabelMaker
         TextBox64.Text = ListBox4.SelectedItem
         ListBox4.Visible = False
         AllowSelect = False
+        TextBox63.Focus()
     End Sub
 
     Private Sub ListBox4_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox4.MouseClick
         TextBox64.Text = ListBox4.SelectedItem
         ListBox4.Visible = False
         AllowSelect = False
+        TextBox63.Focus()
     End Sub
 
     Private Sub TextBox64_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox64.TextChanged
@@ -79,12 +81,14 @@ Partial Public Class LabelMaker
         TextBox65.Text = ListBox5.SelectedItem
         ListBox5.Visible = False
         AllowSelect = False
+        TextBox66.Focus()
     End Sub
 
     Private Sub ListBox5_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox5.MouseClick
         TextBox65.Text = ListBox5.SelectedItem
         ListBox5.Visible = False
         AllowSelect = False
+        TextBox66.Focus()
     End Sub
 
     Private Sub TextBox59_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox59.TextChanged
@@ -131,6 +135,7 @@ Partial Public Class LabelMaker
         TextBox59.Text = ListBox6.SelectedItem
         ListBox6.Visible = False
         AllowSelect = False
+        TextBox55.Focus()
     End Sub
 
     Private Sub TextBox27_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox27.TextChanged
@@ -160,12 +165,14 @@ Partial Public Class LabelMaker
         TextBox27.Text = ListBox1.SelectedItem
         ListBox1.Visible = False
         AllowSelect = False
+        TextBox28.Focus()
     End Sub
 
     Private Sub ListBox1_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListBox1.MouseClick
         TextBox27.Text = ListBox1.SelectedItem
         ListBox1.Visible = False
         AllowSelect = False
+        TextBox28.Focus()
     End Sub
 
     Private Sub Button24_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button24.Click
@@ -437,21 +444,21 @@ Partial Public Class LabelMaker
     Private Sub Button26_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button26.Click
         ' OpenFileDialog1 is shared by several buttons, so the filter is set again on each use.
         OpenFileDialog1.Filter = "Microsoft Excel files(*.xls)|*.xls;*.xlsx"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         If OpenFileDialog1.FileName = "" Then Exit Sub
         FileName2 = OpenFileDialog1.FileName
     End Sub
 
     Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         OpenFileDialog1.Filter = "Microsoft Excel files(*.xls)|*.xls;*.xlsx"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         If OpenFileDialog1.FileName = "" Then Exit Sub
         FileName = OpenFileDialog1.FileName
     End Sub
 
     Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
         OpenFileDialog1.Filter = "Excel files |*.xlsx;*.xls"
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         If OpenFileDialog1.FileName = "" Then Exit Sub
         FileName3 = OpenFileDialog1.FileName
     End Sub
@@ -529,7 +536,7 @@ Partial Public Class LabelMaker
             .CreatePrompt = True
             .OverwritePrompt = True
         End With
-        SaveFileDialog1.ShowDialog()
+        If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
 
         strTempDBName = SaveFileDialog1.FileName
         If strTempDBName = "" Then Exit Sub
@@ -547,7 +554,7 @@ Partial Public Class LabelMaker
             .Filter = "文件类型(*.mdb)|*.mdb"
             .ShowReadOnly = True
         End With
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         strTempDBName = OpenFileDialog1.FileName
         If strTempDBName = "" Then Exit Sub
         ' Replaces the working database file in place with the chosen backup.

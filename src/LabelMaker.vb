@@ -19,6 +19,8 @@ Partial Public Class LabelMaker
             Exit Sub
         End If
         Try
+            ' A taken number is refused before anything is inserted, the name lists included.
+            If dbQuery("select count(*) from collhis where 采集号=?", TextBox66.Text).Rows(0)(0) > 0 Then Throw New ArgumentException(TextBox66.Text)
             ' Longitude/latitude is quote-doubled here and trimmed after, while every other field
             ' is stored untrimmed.
             Dim cap As String = Replace(TextBox62.Text, "'", "''")
@@ -417,6 +419,7 @@ Partial Public Class LabelMaker
     Private Sub TextBox47_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox47.KeyPress
         If e.KeyChar = Chr(13) Then
             Me.Button4.Focus()
+            e.Handled = True
         End If
     End Sub
 

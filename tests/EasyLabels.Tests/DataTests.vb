@@ -71,6 +71,13 @@ Public Class DataTests
             s.Click("Button31", backup, DialogResult.OK)
             Assert.Equal("数据已备份!", s.Messages.Last())
             s.Query("delete from collhis")
+            ' Cancel in either dialog leaves the backup and the database as they are.
+            Dim saved As Byte() = File.ReadAllBytes(backup)
+            s.Click("Button31", DialogResult.Cancel)
+            s.Click("Button29", DialogResult.Cancel)
+            Assert.Equal(saved, File.ReadAllBytes(backup))
+            Assert.Equal(0, s.Query("select count(*) from collhis").Rows(0)(0))
+            Assert.Equal(2, s.Messages.Count)
             s.Click("Button29", backup)
             Assert.Equal("数据已恢复!", s.Messages.Last())
             Assert.Equal({"A-1"}, Rows(s.Query("select 采集号 from collhis")))

@@ -21,6 +21,12 @@ Public Class EntryTests
             Assert.Equal("Tai'an", s.Query("select geog from geog").Rows(0)(0))
             Assert.Equal("Rosaceae", s.Query("select family from family").Rows(0)(0))
             Assert.Equal("Rosaceae", s.Query("select family from species where sp='Rosa chinensis'").Rows(0)(0))
+            ' A taken number is refused, and its new names are not stored either.
+            s.Type("TextBox65", "赵六")
+            s.Type("TextBox64", "泰山")
+            s.Click("Button4")
+            Assert.Equal("采集号重复，无法保存。", s.Messages.Last())
+            Assert.Equal({1, 1, 1}, {"collhis", "collector", "geog"}.Select(Function(table) CInt(s.Query("select count(*) from " & table).Rows(0)(0))))
         End Using
     End Sub
 
@@ -32,6 +38,14 @@ Public Class EntryTests
             picker.Value = New Date(2024, 5, 1)
             Assert.Equal(CStr(New Date(2024, 5, 1)), s.Text("TextBox25"))
             s.Type("TextBox65", "王五")
+            s.Type("TextBox66", "WW-1")
+            s.Click("Button4")
+            ' Under zh-CN the date is written year first, so both year searches find the record.
+            s.Type("TextBox5", "2024")
+            s.Click("Button3")
+            s.Type("TextBox13", "2024")
+            s.Click("Button15")
+            Assert.Equal({"WW-1", "WW-1"}, s.Column("DataGridView1").Concat(s.Column("DataGridView2")))
             s.Type("TextBox64", "云南")
             s.Find(Of NumericUpDown)("Num1").Value = 4
             Session.Raise(s.Find(Of TextBox)("TextBox64"), "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
@@ -52,8 +66,11 @@ Public Class EntryTests
             For i As Integer = 0 To order.Length - 2
                 Dim field As Control = s.Find(Of Control)(order(i))
                 field.Focus()
-                Session.Raise(field, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+                Dim enter As New KeyPressEventArgs(ChrW(13))
+                Session.Raise(field, "OnKeyPress", enter)
                 Assert.Equal(order(i + 1), s.Form.ActiveControl.Name)
+                ' Moving on from the multi-line 附记 takes the key, so it adds no line break.
+                If field.Name = "TextBox47" Then Assert.True(enter.Handled)
             Next
         End Using
     End Sub
@@ -69,10 +86,19 @@ Public Class EntryTests
             s.Type("TextBox64", "云南")
             Assert.True(list.Visible)
             Assert.Equal({"云南大理", "云南昆明"}, list.Items.Cast(Of String)())
+            list.Focus()
             list.SelectedIndex = 1
             Session.Raise(list, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
             Assert.Equal("云南昆明", s.Text("TextBox64"))
             Assert.False(list.Visible)
+            ' A pick goes on to 海拔, since Mono leaves the focus on the hidden list.
+            Assert.Equal("TextBox63", s.Form.ActiveControl.Name)
+            s.Type("TextBox64", "云南")
+            list.Focus()
+            list.SelectedIndex = 0
+            Session.Raise(list, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+            Assert.Equal("云南大理", s.Text("TextBox64"))
+            Assert.Equal("TextBox63", s.Form.ActiveControl.Name)
         End Using
     End Sub
 
@@ -88,7 +114,18 @@ Public Class EntryTests
             Dim families As ListBox = s.Find(Of ListBox)("ListBox6")
             s.ShowTab(families)
             s.Type("TextBox65", "O'")
-            Assert.Equal({"O'Brien"}, s.Find(Of ListBox)("ListBox5").Items.Cast(Of String)())
+            Dim collectors As ListBox = s.Find(Of ListBox)("ListBox5")
+            Assert.Equal({"O'Brien"}, collectors.Items.Cast(Of String)())
+            ' A pick from either list goes on to the next field: 采集号, 俗名.
+            collectors.Focus()
+            collectors.SelectedIndex = 0
+            Session.Raise(collectors, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+            Assert.Equal({"O'Brien", "TextBox66"}, {s.Text("TextBox65"), s.Form.ActiveControl.Name})
+            s.Type("TextBox65", "O")
+            collectors.Focus()
+            collectors.SelectedIndex = 1
+            Session.Raise(collectors, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            Assert.Equal({"Oakes", "TextBox66"}, {s.Text("TextBox65"), s.Form.ActiveControl.Name})
             s.Type("TextBox59", "Xyz")
             Assert.False(families.Visible)
             s.Type("TextBox59", "Ros")
@@ -100,6 +137,11 @@ Public Class EntryTests
             Assert.Equal("Rosaceae", s.Text("TextBox59"))
             Assert.False(families.Visible)
             Assert.Equal("TextBox55", s.Form.ActiveControl.Name)
+            s.Type("TextBox59", "Pin")
+            families.Focus()
+            families.SelectedIndex = 0
+            Session.Raise(families, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            Assert.Equal({"Pinaceae", "TextBox55"}, {s.Text("TextBox59"), s.Form.ActiveControl.Name})
         End Using
     End Sub
 End Class

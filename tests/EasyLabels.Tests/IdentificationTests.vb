@@ -31,10 +31,18 @@ Public Class IdentificationTests
             s.Type("TextBox27", "Rosa")
             Dim list As ListBox = s.Find(Of ListBox)("ListBox1")
             Assert.Equal({"Rosa chinensis"}, list.Items.Cast(Of String)())
+            list.Focus()
             list.SelectedIndex = 0
             Session.Raise(list, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
             Assert.Equal("Rosa chinensis", s.Text("TextBox27"))
             Assert.False(list.Visible)
+            ' A pick by click or Enter goes on to 鉴定人.
+            Assert.Equal("TextBox28", s.Form.ActiveControl.Name)
+            s.Type("TextBox27", "Rosa")
+            list.Focus()
+            list.SelectedIndex = 0
+            Session.Raise(list, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+            Assert.Equal({"Rosa chinensis", "TextBox28"}, {s.Text("TextBox27"), s.Form.ActiveControl.Name})
         End Using
     End Sub
 

@@ -7,7 +7,7 @@ Imports System.Reflection
 ''' that holds what the program's folder holds. Buttons are clicked on their tab as a user clicks
 ''' them, and the modal forms that a click opens are answered from a WinForms timer: a message box
 ''' with only an OK button is acknowledged and its text kept in Messages; a question takes the next
-''' answer (a DialogResult), a file dialog the next path.
+''' answer (a DialogResult), a file dialog the next path, or Cancel.
 ''' </summary>
 Friend Class Session
     Implements IDisposable
@@ -161,6 +161,8 @@ Friend Class Session
             modal.DialogResult = DialogResult.OK
         ElseIf message IsNot Nothing Then
             Messages.Add(message.GetValue(modal))
+            modal.DialogResult = answers.Dequeue()
+        ElseIf TypeOf answers.Peek() Is DialogResult Then
             modal.DialogResult = answers.Dequeue()
         Else
             ' A file dialog: the path goes into its file name box, then its Open or Save button.
