@@ -27,7 +27,7 @@ Friend Class Session
             folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
             Directory.CreateDirectory(folder)
             For Each name As String In {"Label.mdb", "easylabels-help.rtf"}
-                File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name), Path.Combine(folder, name))
+                File.Copy(Path.Combine(Path.GetDirectoryName(Me.GetType().Assembly.Location), name), Path.Combine(folder, name))
             Next
         End If
         Me.Folder = folder
