@@ -32,7 +32,7 @@ Partial Public Class LabelMaker
     End Sub
 
     Private Sub TextBox64_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox64.KeyDown
-        If e.KeyCode = Keys.Down Then
+        If e.KeyCode = Keys.Down And ListBox4.Visible Then
             ListBox4.Focus()
             ListBox4.SelectedIndex = 0
         End If
@@ -69,7 +69,7 @@ Partial Public Class LabelMaker
     End Sub
 
     Private Sub TextBox65_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox65.KeyDown
-        If e.KeyCode = Keys.Down Then
+        If e.KeyCode = Keys.Down And ListBox5.Visible Then
             ListBox5.Focus()
             ListBox5.SelectedIndex = 0
         End If
@@ -115,7 +115,7 @@ Partial Public Class LabelMaker
     End Sub
 
     Private Sub TextBox59_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox59.KeyDown
-        If e.KeyCode = Keys.Down Then
+        If e.KeyCode = Keys.Down And ListBox6.Visible Then
             ListBox6.Focus()
             ListBox6.SelectedIndex = 0
         End If
@@ -148,14 +148,14 @@ Partial Public Class LabelMaker
     End Sub
 
     Private Sub TextBox27_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox27.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ChrW(13) And ListBox1.Visible Then
             ListBox1.Focus()
             ListBox1.SelectedIndex = 0
         End If
     End Sub
 
     Private Sub TextBox27_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox27.KeyDown
-        If e.KeyCode = Keys.Down Then
+        If e.KeyCode = Keys.Down And ListBox1.Visible Then
             ListBox1.Focus()
             ListBox1.SelectedIndex = 0
         End If
@@ -372,10 +372,12 @@ Partial Public Class LabelMaker
             MsgBox("请选择选择导入文件")
             Exit Sub
         End If
+        Dim xlApp As Excel.Application = Nothing
+        Dim exbook As Excel.Workbook = Nothing
         Try
-            Dim xlApp As Excel.Application = New Excel.Application
+            xlApp = New Excel.Application
             Dim SheetAdd As Excel.Worksheet = New Excel.Worksheet
-            Dim exbook As Excel.Workbook = xlApp.Workbooks.Open(FileName2)
+            exbook = xlApp.Workbooks.Open(FileName2)
             xlApp.Visible = False
             xlApp.DisplayAlerts = False
             xlApp.ShowWindowsInTaskbar = False
@@ -386,10 +388,10 @@ Partial Public Class LabelMaker
             Dim cl, j As Integer, sql0, vl As String
             sql0 = ""
             For cl = 1 To 3
-                ' Each of the first three header cells must be one of the three field names. The
-                ' column list follows the sheet's own order, so the values of each row line up
-                ' with it.
-                If InStr("学名,鉴定人,鉴定日期", Trim(CType(SheetAdd.Cells(1, cl), Excel.Range).value)) > 0 Then
+                ' Each of the first three header cells must be one of the three field names, not
+                ' taken by an earlier cell. The column list follows the sheet's own order, so the
+                ' values of each row line up with it.
+                If InStr(",学名,鉴定人,鉴定日期,", "," & Trim(CType(SheetAdd.Cells(1, cl), Excel.Range).value) & ",") > 0 And InStr(sql0 & ",", "," & Trim(CType(SheetAdd.Cells(1, cl), Excel.Range).value) & ",") = 0 Then
                     sql0 = sql0 & "," & CType(SheetAdd.Cells(1, cl), Excel.Range).value
 
                 Else
@@ -434,6 +436,8 @@ Partial Public Class LabelMaker
             ProgressBar2.Visible = False
         Catch exp As Exception
             ProgressBar2.Visible = False
+            If exbook IsNot Nothing Then exbook.Close()
+            If xlApp IsNot Nothing Then xlApp.Quit()
             ' Rows inserted before the failure stay in iden.
             MsgBox("检查EXCEL文件字段名是否正确! " + exp.ToString)
         Finally
@@ -486,16 +490,15 @@ Partial Public Class LabelMaker
             oleDap.Fill(dS, "hi")
             ProgressBar3.Visible = True
             ProgressBar3.Minimum = 0
-            ' Value runs from 0 to Rows.Count - 1, matching this range.
-            ProgressBar3.Maximum = dS.Tables(0).Rows.Count - 1
+            ' Value runs from 0 to Rows.Count - 1, matching this range; a sheet with no rows keeps 0.
+            ProgressBar3.Maximum = Math.Max(dS.Tables(0).Rows.Count - 1, 0)
             Dim r As Integer
             For r = 0 To dS.Tables(0).Rows.Count - 1
                 ' The sheet must have 学名 and 科名 columns. A missing one raises an exception, and
                 ' the catch reports it while the rows already inserted remain.
-                dbQuery("insert into species(sp,family) values('" & Replace(dS.Tables(0).Rows(r)("学名").ToString, "'", "''") & "','" & Replace(dS.Tables(0).Rows(r)("科名").ToString, "'", "''") & "')")
-                ' The family is inserted once per species row, so a family shared by several
-                ' species is inserted that many times.
-                dbQuery("insert into family(family) values('" & Replace(dS.Tables(0).Rows(r)("科名").ToString, "'", "''") & "')")
+                ' A name already listed, such as a family shared by several species, is not added again.
+                If IsNewName("species", "sp", dS.Tables(0).Rows(r)("学名").ToString) Then dbQuery("insert into species(sp,family) values('" & Replace(dS.Tables(0).Rows(r)("学名").ToString, "'", "''") & "','" & Replace(dS.Tables(0).Rows(r)("科名").ToString, "'", "''") & "')")
+                If IsNewName("family", "family", dS.Tables(0).Rows(r)("科名").ToString) Then dbQuery("insert into family(family) values('" & Replace(dS.Tables(0).Rows(r)("科名").ToString, "'", "''") & "')")
                 ProgressBar3.Value = r
             Next
             MsgBox("成功导入")

@@ -19,8 +19,6 @@ Partial Public Class LabelMaker
             Exit Sub
         End If
         Try
-            ' A taken number is refused before anything is inserted, the name lists included.
-            If dbQuery("select count(*) from collhis where 采集号=?", TextBox66.Text).Rows(0)(0) > 0 Then Throw New ArgumentException(TextBox66.Text)
             ' Longitude/latitude is quote-doubled here and trimmed after, while every other field
             ' is stored untrimmed.
             Dim cap As String = Replace(TextBox62.Text, "'", "''")
@@ -29,14 +27,14 @@ Partial Public Class LabelMaker
               & SqlText(TextBox63.Text) & "','" & Trim(cap) & "','" & SqlText(TextBox60.Text) & "','" & SqlText(TextBox54.Text) & "','" _
               & SqlText(TextBox55.Text) & "','" & SqlText(TextBox59.Text) & "','" & SqlText(TextBox58.Text) & "','" & SqlText(TextBox47.Text) & "'," _
               & Num1.Value & ")")
-            dbQuery("insert into collector(coll) values('" & SqlText(TextBox65.Text) & "')")
-            dbQuery("insert into geog(geog) values('" & SqlText(TextBox64.Text) & "')")
+            If IsNewName("collector", "coll", TextBox65.Text) Then dbQuery("insert into collector(coll) values('" & SqlText(TextBox65.Text) & "')")
+            If IsNewName("geog", "geog", TextBox64.Text) Then dbQuery("insert into geog(geog) values('" & SqlText(TextBox64.Text) & "')")
             ' A species row is added only when a scientific name was typed, and a family row only
-            ' when a family was typed.
-            If TextBox58.Text <> "" Then
+            ' when a family was typed; a name already listed is not added again.
+            If TextBox58.Text <> "" AndAlso IsNewName("species", "sp", TextBox58.Text) Then
                 dbQuery("insert into species(sp,family) values('" & SqlText(TextBox58.Text) & "','" & SqlText(TextBox59.Text) & "')")
             End If
-            If TextBox59.Text <> "" Then
+            If TextBox59.Text <> "" AndAlso IsNewName("family", "family", TextBox59.Text) Then
                 dbQuery("insert into family(family) values('" & SqlText(TextBox59.Text) & "')")
             End If
             MessageBox.Show("保存成功")
@@ -54,6 +52,14 @@ Partial Public Class LabelMaker
         Dim dt As New DataTable
         dt = dbQuery("select count(*) from " + db)
         Return dt.Rows(0)(0)
+    End Function
+
+    ''' <summary>
+    ''' True when the name is not yet in the suggestion table, where each name is kept once. Table
+    ''' and column are concatenated into the SQL, as in RecordCounter.
+    ''' </summary>
+    Private Function IsNewName(ByVal table As String, ByVal column As String, ByVal name As String) As Boolean
+        Return dbQuery("select count(*) from " & table & " where " & column & "=?", name).Rows(0)(0) = 0
     End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -278,10 +284,10 @@ Partial Public Class LabelMaker
     ''' <summary>
     ''' A new connection is built per call, and Fill opens and closes it itself. Statements that
     ''' return no row set (insert, delete) leave ds without tables, so the result is Nothing and
-    ''' callers ignore it. The values are bound in order to the ? placeholders of str.
+    ''' callers ignore it. A failing statement throws to the caller. The values are bound in order
+    ''' to the ? placeholders of str.
     ''' </summary>
     Public Function dbQuery(ByVal str As String, ByVal ParamArray values() As Object) As DataTable
-        On Error Resume Next
         Dim myConn As New System.Data.OleDb.OleDbConnection
         myConn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & costr
         Dim adapter As New System.Data.OleDb.OleDbDataAdapter(str, myConn)
@@ -290,6 +296,7 @@ Partial Public Class LabelMaker
         Next
         Dim ds As New DataSet()
         adapter.Fill(ds)
+        If ds.Tables.Count = 0 Then Return Nothing
         Return ds.Tables(0)
     End Function
 
@@ -475,6 +482,7 @@ Partial Public Class LabelMaker
             connExcel.ConnectionString = strConn
             connExcel.Open()
             dt = connExcel.GetOleDbSchemaTable(OleDb.OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
+            connExcel.Close()
 
             ' Column 2 of the schema table is TABLE_NAME, so this returns the first sheet's name.
             Return dt.Rows(0)(2)
@@ -488,9 +496,9 @@ Partial Public Class LabelMaker
             Exit Sub
         End If
 
+        Dim xlApp As Excel.Application = Nothing
+        Dim xlWorkBook As Excel.Workbook = Nothing
         Try
-            Dim xlApp As Excel.Application
-            Dim xlWorkBook As Excel.Workbook
             Dim xlWorkSheet As Excel.Worksheet
             Dim irow, icol As Integer
             xlApp = New Excel.ApplicationClass
@@ -509,9 +517,10 @@ Partial Public Class LabelMaker
             Dim intArr(13) As Integer
             Dim j As Integer = 0, ir As Integer = 1
             ' intArr maps import position to sheet column, so headers may be in any order. Headers
-            ' not found in the field list are skipped.
+            ' that are not a whole field name, blank ones included, or that repeat an earlier one
+            ' are skipped.
             For i As Integer = 1 To irow
-                If InStr("采集人,采集号,采集日期,产地,生境,海拔,经纬度,科名,学名,俗名,习性,标本份数,备注", Trim(xlWorkSheet.Cells(1, i).value)) > 0 Then
+                If InStr(",采集人,采集号,采集日期,产地,生境,海拔,经纬度,科名,学名,俗名,习性,标本份数,备注,", "," & Trim(xlWorkSheet.Cells(1, i).value) & ",") > 0 And InStr(strTitle & ",", "," & Trim(xlWorkSheet.Cells(1, i).value) & ",") = 0 Then
                     strTitle += "," + xlWorkSheet.Cells(1, i).value
                     ' j remembers which import position holds the copies count. It stays 0 when
                     ' that column is absent, and since positions start at 1 no value is then
@@ -564,6 +573,8 @@ Partial Public Class LabelMaker
 
         Catch ex As Exception
             ProgressBar1.Visible = False
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close()
+            If xlApp IsNot Nothing Then xlApp.Quit()
             MsgBox("检查EXCEL文件字段名是否正确! " & ex.ToString)
         Finally
 

@@ -8,9 +8,9 @@ Public Class DataTests
     Public Sub CollectionImportStoresEachRowByItsHeadersInAnyOrder()
         Using s As New Session()
             Dim book As String = s.Workbook("coll.xlsx",
-                {"产地", "采集号", "颜色", "采集人", "标本份数"},
-                {"云南昆明", "K-1", "红", "张三", 3},
-                {"Tai'an", 1002, "蓝", "O'Neil", Nothing})
+                {"产地", "采集号", "颜色", Nothing, "采集", "采集人", "标本份数"},
+                {"云南昆明", "K-1", "红", "x", "y", "张三", 3},
+                {"Tai'an", 1002, "蓝", "x", "y", "O'Neil", Nothing})
             s.Click("Button12")
             Assert.Equal({"请选择选择导入文件"}, s.Messages)
             s.Click("Button23", book)
@@ -18,6 +18,10 @@ Public Class DataTests
             Assert.Equal("成功导入", s.Messages.Last())
             Assert.Equal({"1002|O'Neil|Tai'an|1", "K-1|张三|云南昆明|3"},
                          Rows(s.Query("select 采集号,采集人,产地,标本份数 from collhis order by 采集号")))
+            ' Numbers already stored are not taken again, and the import says so.
+            s.Click("Button12")
+            Assert.StartsWith("检查EXCEL文件字段名是否正确!", s.Messages.Last())
+            Assert.Equal(2, s.Query("select count(*) from collhis").Rows(0)(0))
         End Using
     End Sub
 
@@ -38,10 +42,10 @@ Public Class DataTests
     <Fact>
     Public Sub SpeciesImportStoresEachNameWithItsFamily()
         Using s As New Session()
-            s.Click("Button28", s.Workbook("species.xlsx", {"科名", "学名"}, {"Rosaceae", "Rosa chinensis"}, {"Pinaceae", "Abies fabri"}))
+            s.Click("Button28", s.Workbook("species.xlsx", {"科名", "学名"}, {"Rosaceae", "Rosa chinensis"}, {"Pinaceae", "Abies fabri"}, {"Rosaceae", "Rosa rugosa"}))
             s.Click("Button30")
             Assert.Equal({"成功导入"}, s.Messages)
-            Assert.Equal({"Abies fabri|Pinaceae", "Rosa chinensis|Rosaceae"}, Rows(s.Query("select sp,family from species order by sp")))
+            Assert.Equal({"Abies fabri|Pinaceae", "Rosa chinensis|Rosaceae", "Rosa rugosa|Rosaceae"}, Rows(s.Query("select sp,family from species order by sp")))
             Assert.Equal({"Pinaceae", "Rosaceae"}, Rows(s.Query("select family from family order by family")))
         End Using
     End Sub

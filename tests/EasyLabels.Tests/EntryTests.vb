@@ -27,6 +27,13 @@ Public Class EntryTests
             s.Click("Button4")
             Assert.Equal("采集号重复，无法保存。", s.Messages.Last())
             Assert.Equal({1, 1, 1}, {"collhis", "collector", "geog"}.Select(Function(table) CInt(s.Query("select count(*) from " & table).Rows(0)(0))))
+            ' Names already in the lists are kept once.
+            s.Type("TextBox65", "王五")
+            s.Type("TextBox66", "WW-002")
+            s.Type("TextBox64", "Tai'an")
+            s.Click("Button4")
+            Assert.Equal("保存成功", s.Messages.Last())
+            Assert.Equal({2, 1, 1, 1, 1}, {"collhis", "collector", "geog", "family", "species"}.Select(Function(table) CInt(s.Query("select count(*) from " & table).Rows(0)(0))))
         End Using
     End Sub
 
@@ -113,6 +120,13 @@ Public Class EntryTests
             Next
             Dim families As ListBox = s.Find(Of ListBox)("ListBox6")
             s.ShowTab(families)
+            ' Down before any name is listed leaves the focus in the box.
+            For Each name As String In {"TextBox64", "TextBox65", "TextBox59"}
+                Dim box As Control = s.Find(Of Control)(name)
+                box.Focus()
+                Session.Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Down))
+                Assert.Equal(name, s.Form.ActiveControl.Name)
+            Next
             s.Type("TextBox65", "O'")
             Dim collectors As ListBox = s.Find(Of ListBox)("ListBox5")
             Assert.Equal({"O'Brien"}, collectors.Items.Cast(Of String)())

@@ -28,6 +28,12 @@ Public Class IdentificationTests
             Dim picker As DateTimePicker = s.Find(Of DateTimePicker)("DateTimePicker1")
             picker.Value = New Date(2024, 7, 8)
             Assert.Equal(CStr(New Date(2024, 7, 8)), s.Text("TextBox3"))
+            ' Enter or Down before any name is listed leaves the focus in the box.
+            Dim box As TextBox = s.Find(Of TextBox)("TextBox27")
+            box.Focus()
+            Session.Raise(box, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+            Session.Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Down))
+            Assert.Equal("TextBox27", s.Form.ActiveControl.Name)
             s.Type("TextBox27", "Rosa")
             Dim list As ListBox = s.Find(Of ListBox)("ListBox1")
             Assert.Equal({"Rosa chinensis"}, list.Items.Cast(Of String)())

@@ -26,7 +26,8 @@ Public Class StartupTests
             Assert.Null(session.Query("insert into iden(学名,鉴定人,鉴定日期) values('Pinus armandii','李四','2024-05-01')"))
             Dim row As DataRow = session.Query("select 学名,鉴定人,份数 from iden").Rows(0)
             Assert.Equal({"Pinus armandii", "李四", 1}, row.ItemArray.Select(Function(v) CObj(If(TypeOf v Is Long, CInt(v), v))))
-            Assert.Null(session.Query("select * from no_such_table"))
+            ' A failing statement is not passed over in silence.
+            Assert.ThrowsAny(Of Exception)(Function() session.Query("select * from no_such_table"))
             Assert.Null(session.Query("delete * from iden"))
             Assert.Equal(0, session.Query("select count(*) from iden").Rows(0)(0))
         End Using
