@@ -247,7 +247,7 @@ Partial Public Class LabelMaker
         TextBox28.Text = DataGridView4.Item(1, DataGridView4.CurrentCell.RowIndex).Value
         TextBox3.Text = DataGridView4.Item(2, DataGridView4.CurrentCell.RowIndex).Value
         Num2.Value = DataGridView4.Item(3, DataGridView4.CurrentCell.RowIndex).Value
-        pos = DataGridView4.Item(4, DataGridView4.CurrentCell.RowIndex).Value
+        idenId = DataGridView4.Item(4, DataGridView4.CurrentCell.RowIndex).Value
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
@@ -256,13 +256,13 @@ Partial Public Class LabelMaker
     End Sub
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
-        ' pos is the id of the record last clicked in DataGridView4.
-        dbQuery("update iden set 学名=?,鉴定人=?,鉴定日期=?,份数=? where id=?", TextBox27.Text, TextBox28.Text, TextBox3.Text, Num2.Value, pos)
+        ' idenId is the id of the record last clicked in DataGridView4.
+        dbQuery("update iden set 学名=?,鉴定人=?,鉴定日期=?,份数=? where id=?", TextBox27.Text, TextBox28.Text, TextBox3.Text, Num2.Value, idenId)
         getIdenLabel()
     End Sub
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
-        dbQuery("delete from iden where id=?", pos)
+        dbQuery("delete from iden where id=?", idenId)
         getIdenLabel()
     End Sub
 
@@ -367,40 +367,40 @@ Partial Public Class LabelMaker
     End Function
 
     Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button27.Click
-        ' FileName2 is set only by Button26.
-        If FileName2 = "" Then
+        ' idenFileName is set only by Button26.
+        If idenFileName = "" Then
             MsgBox("请选择选择导入文件")
             Exit Sub
         End If
         Dim xlApp As Excel.Application = Nothing
-        Dim exbook As Excel.Workbook = Nothing
+        Dim xlWorkBook As Excel.Workbook = Nothing
         Try
             xlApp = New Excel.Application
-            Dim SheetAdd As Excel.Worksheet = New Excel.Worksheet
-            exbook = xlApp.Workbooks.Open(FileName2)
+            Dim xlWorkSheet As Excel.Worksheet = New Excel.Worksheet
+            xlWorkBook = xlApp.Workbooks.Open(idenFileName)
             xlApp.Visible = False
             xlApp.DisplayAlerts = False
             xlApp.ShowWindowsInTaskbar = False
-            SheetAdd = CType(exbook.Sheets(1), Excel.Worksheet)
+            xlWorkSheet = CType(xlWorkBook.Sheets(1), Excel.Worksheet)
             Dim row0, col0 As Integer
-            row0 = SheetAdd.UsedRange.Rows.Count
-            col0 = SheetAdd.UsedRange.Columns.Count
+            row0 = xlWorkSheet.UsedRange.Rows.Count
+            col0 = xlWorkSheet.UsedRange.Columns.Count
             Dim cl, j As Integer, sql0, vl As String
             sql0 = ""
             For cl = 1 To 3
                 ' Each of the first three header cells must be one of the three field names, not
                 ' taken by an earlier cell. The column list follows the sheet's own order, so the
                 ' values of each row line up with it.
-                If InStr(",学名,鉴定人,鉴定日期,", "," & Trim(CType(SheetAdd.Cells(1, cl), Excel.Range).value) & ",") > 0 And InStr(sql0 & ",", "," & Trim(CType(SheetAdd.Cells(1, cl), Excel.Range).value) & ",") = 0 Then
-                    sql0 = sql0 & "," & CType(SheetAdd.Cells(1, cl), Excel.Range).value
+                If InStr(",学名,鉴定人,鉴定日期,", "," & Trim(CType(xlWorkSheet.Cells(1, cl), Excel.Range).value) & ",") > 0 And InStr(sql0 & ",", "," & Trim(CType(xlWorkSheet.Cells(1, cl), Excel.Range).value) & ",") = 0 Then
+                    sql0 = sql0 & "," & CType(xlWorkSheet.Cells(1, cl), Excel.Range).value
 
                 Else
-                    Dim badField As String = Trim(CType(SheetAdd.Cells(1, cl), Excel.Range).value)
+                    Dim badField As String = Trim(CType(xlWorkSheet.Cells(1, cl), Excel.Range).value)
                     ' Excel is closed and released before the early exit so the hidden instance
                     ' does not stay open.
-                    SheetAdd = Nothing
-                    exbook.Close()
-                    exbook = Nothing
+                    xlWorkSheet = Nothing
+                    xlWorkBook.Close()
+                    xlWorkBook = Nothing
                     xlApp.Quit()
                     xlApp = Nothing
                     MessageBox.Show("字段名[" & badField & "]不正确无法导入")
@@ -419,7 +419,7 @@ Partial Public Class LabelMaker
                 For cl = 1 To 3
                     ' Trim turns an empty cell into "", so it is stored as ''. Quotes inside a
                     ' value are doubled.
-                    vl = vl & ",'" & Replace(Trim(CType(SheetAdd.Cells(j, cl), Excel.Range).value), "'", "''") & "'"
+                    vl = vl & ",'" & Replace(Trim(CType(xlWorkSheet.Cells(j, cl), Excel.Range).value), "'", "''") & "'"
                 Next
                 ' Same leading-comma removal for the values of this row.
                 vl = Replace(vl, ",", "", 1, 1)
@@ -427,16 +427,16 @@ Partial Public Class LabelMaker
                 dbQuery("insert into iden(" & sql0 & ") values(" & vl & ")")
                 ProgressBar2.Value = j
             Next
-            SheetAdd = Nothing
-            exbook.Close()
-            exbook = Nothing
+            xlWorkSheet = Nothing
+            xlWorkBook.Close()
+            xlWorkBook = Nothing
             xlApp.Quit()
             xlApp = Nothing
             MsgBox("成功导入")
             ProgressBar2.Visible = False
         Catch exp As Exception
             ProgressBar2.Visible = False
-            If exbook IsNot Nothing Then exbook.Close()
+            If xlWorkBook IsNot Nothing Then xlWorkBook.Close()
             If xlApp IsNot Nothing Then xlApp.Quit()
             ' Rows inserted before the failure stay in iden.
             MsgBox("检查EXCEL文件字段名是否正确! " + exp.ToString)
@@ -450,25 +450,25 @@ Partial Public Class LabelMaker
         OpenFileDialog1.Filter = "Microsoft Excel files(*.xls)|*.xls;*.xlsx"
         If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         If OpenFileDialog1.FileName = "" Then Exit Sub
-        FileName2 = OpenFileDialog1.FileName
+        idenFileName = OpenFileDialog1.FileName
     End Sub
 
     Private Sub Button23_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button23.Click
         OpenFileDialog1.Filter = "Microsoft Excel files(*.xls)|*.xls;*.xlsx"
         If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         If OpenFileDialog1.FileName = "" Then Exit Sub
-        FileName = OpenFileDialog1.FileName
+        collFileName = OpenFileDialog1.FileName
     End Sub
 
     Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
         OpenFileDialog1.Filter = "Excel files |*.xlsx;*.xls"
         If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         If OpenFileDialog1.FileName = "" Then Exit Sub
-        FileName3 = OpenFileDialog1.FileName
+        speciesFileName = OpenFileDialog1.FileName
     End Sub
 
     Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
-        If FileName3 = "" Then
+        If speciesFileName = "" Then
             MsgBox("请选择选择导入文件")
             Exit Sub
         End If
@@ -478,9 +478,9 @@ Partial Public Class LabelMaker
         Dim oleDap As OleDbDataAdapter
         Dim dS As DataSet
         Dim strConn As String
-        strConn = " Provider = Microsoft.Jet.OLEDB.4.0 ; Data Source =" & FileName3 & ";Extended Properties=""Excel 12.0;HDR=yes"""
+        strConn = " Provider = Microsoft.Jet.OLEDB.4.0 ; Data Source =" & speciesFileName & ";Extended Properties=""Excel 12.0;HDR=yes"""
         oleConn = New OleDbConnection(strConn)
-        Dim tableName As String = GetExcelTableNames(FileName3)
+        Dim tableName As String = GetExcelTableNames(speciesFileName)
         strSQL = "SELECT * FROM [" & tableName & "]"
         oleConn.Open()
         oleDap = New OleDbDataAdapter(strSQL, oleConn)
@@ -529,7 +529,7 @@ Partial Public Class LabelMaker
     End Sub
 
     Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
-        Dim strdbname As String = costr
+        Dim strdbname As String = dbFileName
         Dim strTempDBName As String
         With SaveFileDialog1
             .CheckPathExists = True
@@ -561,7 +561,7 @@ Partial Public Class LabelMaker
         strTempDBName = OpenFileDialog1.FileName
         If strTempDBName = "" Then Exit Sub
         ' Replaces the working database file in place with the chosen backup.
-        File.Copy(strTempDBName, costr, True)
+        File.Copy(strTempDBName, dbFileName, True)
 
         MessageBox.Show("数据已恢复!")
     End Sub

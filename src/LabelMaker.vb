@@ -6,12 +6,12 @@ Partial Public Class LabelMaker
     Inherits System.Windows.Forms.Form
 
     ' The working database: LabelMaker_Load copies Label.mdb here on first run.
-    Dim costr As String = "c:\EasyLabels\label.mdb"
+    Dim dbFileName As String = "c:\EasyLabels\label.mdb"
     Dim dtColl As DataTable, dtCollC As New DataTable, dtIden As New DataTable
     Dim AllowSelect As Boolean
-    Dim pos As Integer
+    Dim idenId As Integer
     Dim t1, t2 As String
-    Dim FileName, FileName2, FileName3 As String
+    Dim collFileName, idenFileName, speciesFileName As String
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         If TextBox65.Text = "" Or TextBox66.Text = "" Then
@@ -48,9 +48,9 @@ Partial Public Class LabelMaker
     ''' The table name is concatenated into the SQL, so only fixed table names should be passed.
     ''' Returns the single count cell.
     ''' </summary>
-    Private Function RecordCounter(ByVal db As String) As Integer
+    Private Function RecordCounter(ByVal table As String) As Integer
         Dim dt As New DataTable
-        dt = dbQuery("select count(*) from " + db)
+        dt = dbQuery("select count(*) from " + table)
         Return dt.Rows(0)(0)
     End Function
 
@@ -289,7 +289,7 @@ Partial Public Class LabelMaker
     ''' </summary>
     Public Function dbQuery(ByVal str As String, ByVal ParamArray values() As Object) As DataTable
         Dim myConn As New System.Data.OleDb.OleDbConnection
-        myConn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & costr
+        myConn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dbFileName
         Dim adapter As New System.Data.OleDb.OleDbDataAdapter(str, myConn)
         For Each value As Object In values
             adapter.SelectCommand.Parameters.AddWithValue("?", value)
@@ -491,7 +491,7 @@ Partial Public Class LabelMaker
     End Function
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
-        If FileName = "" Then
+        If collFileName = "" Then
             MsgBox("请选择选择导入文件")
             Exit Sub
         End If
@@ -504,22 +504,21 @@ Partial Public Class LabelMaker
             xlApp = New Excel.ApplicationClass
             xlWorkSheet = New Excel.Worksheet
 
-            xlWorkBook = xlApp.Workbooks.Open(FileName)
+            xlWorkBook = xlApp.Workbooks.Open(collFileName)
             xlApp.Visible = False
             xlApp.DisplayAlerts = False
             xlApp.ShowWindowsInTaskbar = False
 
             xlWorkSheet = xlWorkBook.Sheets(1)
-            ' icol receives the row count and irow the column count.
-            icol = xlWorkSheet.UsedRange.Rows.Count
-            irow = xlWorkSheet.UsedRange.Columns.Count
+            irow = xlWorkSheet.UsedRange.Rows.Count
+            icol = xlWorkSheet.UsedRange.Columns.Count
             Dim strTitle As String = ""
             Dim intArr(13) As Integer
             Dim j As Integer = 0, ir As Integer = 1
             ' intArr maps import position to sheet column, so headers may be in any order. Headers
             ' that are not a whole field name, blank ones included, or that repeat an earlier one
             ' are skipped.
-            For i As Integer = 1 To irow
+            For i As Integer = 1 To icol
                 If InStr(",采集人,采集号,采集日期,产地,生境,海拔,经纬度,科名,学名,俗名,习性,标本份数,备注,", "," & Trim(xlWorkSheet.Cells(1, i).value) & ",") > 0 And InStr(strTitle & ",", "," & Trim(xlWorkSheet.Cells(1, i).value) & ",") = 0 Then
                     strTitle += "," + xlWorkSheet.Cells(1, i).value
                     ' j remembers which import position holds the copies count. It stays 0 when
@@ -539,9 +538,9 @@ Partial Public Class LabelMaker
 
             ProgressBar1.Visible = True
             ProgressBar1.Minimum = 1
-            ProgressBar1.Maximum = icol
+            ProgressBar1.Maximum = irow
             ' Row 1 holds the headers, so data starts at row 2.
-            For i As Integer = 2 To icol
+            For i As Integer = 2 To irow
                 Dim row As String = ""
                 For ii As Integer = 1 To ir - 1
                     If ii = j Then
