@@ -323,9 +323,7 @@ Partial Public Class LabelMaker
             MsgBox("您还未选择要打印的标签")
             Exit Sub
         End If
-        Dim rs0 As DialogResult
-        rs0 = MessageBox.Show("确定要打印吗?", "打印预览", MessageBoxButtons.YesNo)
-        If rs0 = Windows.Forms.DialogResult.No Then
+        If MessageBox.Show("确定要打印吗?", "打印预览", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.No Then
             Exit Sub
         End If
         Cursor.Current = Cursors.WaitCursor
@@ -376,12 +374,12 @@ Partial Public Class LabelMaker
         Dim xlWorkBook As Excel.Workbook = Nothing
         Try
             xlApp = New Excel.Application
-            Dim xlWorkSheet As Excel.Worksheet = New Excel.Worksheet
+            Dim xlWorkSheet As Excel.Worksheet
             xlWorkBook = xlApp.Workbooks.Open(idenFileName)
             xlApp.Visible = False
             xlApp.DisplayAlerts = False
             xlApp.ShowWindowsInTaskbar = False
-            xlWorkSheet = CType(xlWorkBook.Sheets(1), Excel.Worksheet)
+            xlWorkSheet = xlWorkBook.Sheets(1)
             Dim row0, col0 As Integer
             row0 = xlWorkSheet.UsedRange.Rows.Count
             col0 = xlWorkSheet.UsedRange.Columns.Count
@@ -391,11 +389,11 @@ Partial Public Class LabelMaker
                 ' Each of the first three header cells must be one of the three field names, not
                 ' taken by an earlier cell. The column list follows the sheet's own order, so the
                 ' values of each row line up with it.
-                If InStr(",学名,鉴定人,鉴定日期,", "," & Trim(CType(xlWorkSheet.Cells(1, cl), Excel.Range).value) & ",") > 0 And InStr(sql0 & ",", "," & Trim(CType(xlWorkSheet.Cells(1, cl), Excel.Range).value) & ",") = 0 Then
-                    sql0 = sql0 & "," & CType(xlWorkSheet.Cells(1, cl), Excel.Range).value
+                If InStr(",学名,鉴定人,鉴定日期,", "," & Trim(xlWorkSheet.Cells(1, cl).value) & ",") > 0 And InStr(sql0 & ",", "," & Trim(xlWorkSheet.Cells(1, cl).value) & ",") = 0 Then
+                    sql0 = sql0 & "," & xlWorkSheet.Cells(1, cl).value
 
                 Else
-                    Dim badField As String = Trim(CType(xlWorkSheet.Cells(1, cl), Excel.Range).value)
+                    Dim badField As String = Trim(xlWorkSheet.Cells(1, cl).value)
                     ' Excel is closed and released before the early exit so the hidden instance
                     ' does not stay open.
                     xlWorkSheet = Nothing
@@ -419,7 +417,7 @@ Partial Public Class LabelMaker
                 For cl = 1 To 3
                     ' Trim turns an empty cell into "", so it is stored as ''. Quotes inside a
                     ' value are doubled.
-                    vl = vl & ",'" & Replace(Trim(CType(xlWorkSheet.Cells(j, cl), Excel.Range).value), "'", "''") & "'"
+                    vl = vl & ",'" & Replace(Trim(xlWorkSheet.Cells(j, cl).value), "'", "''") & "'"
                 Next
                 ' Same leading-comma removal for the values of this row.
                 vl = Replace(vl, ",", "", 1, 1)
@@ -472,7 +470,6 @@ Partial Public Class LabelMaker
             MsgBox("请选择选择导入文件")
             Exit Sub
         End If
-        Dim xls As New ExcelFile
         Dim strSQL As String = ""
         Dim oleConn As OleDbConnection
         Dim oleDap As OleDbDataAdapter
@@ -529,7 +526,6 @@ Partial Public Class LabelMaker
     End Sub
 
     Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
-        Dim strdbname As String = dbFileName
         Dim strTempDBName As String
         With SaveFileDialog1
             .CheckPathExists = True
@@ -544,7 +540,7 @@ Partial Public Class LabelMaker
         strTempDBName = SaveFileDialog1.FileName
         If strTempDBName = "" Then Exit Sub
         ' Overwrite is allowed because OverwritePrompt has already asked the user.
-        File.Copy(strdbname, strTempDBName, True)
+        File.Copy(dbFileName, strTempDBName, True)
         MessageBox.Show("数据已备份!")
     End Sub
 

@@ -10,7 +10,6 @@ Partial Public Class LabelMaker
     Dim dtColl As DataTable, dtCollC As New DataTable, dtIden As New DataTable
     Dim AllowSelect As Boolean
     Dim idenId As Integer
-    Dim t1, t2 As String
     Dim collFileName, idenFileName, speciesFileName As String
 
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
@@ -49,8 +48,7 @@ Partial Public Class LabelMaker
     ''' Returns the single count cell.
     ''' </summary>
     Private Function RecordCounter(ByVal table As String) As Integer
-        Dim dt As New DataTable
-        dt = dbQuery("select count(*) from " + table)
+        Dim dt As DataTable = dbQuery("select count(*) from " + table)
         Return dt.Rows(0)(0)
     End Function
 
@@ -265,7 +263,7 @@ Partial Public Class LabelMaker
     Private Sub Tab1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tab1.SelectedIndexChanged
         getIdenLabel()
     End Sub
-    Private Function getIdenLabel()
+    Private Sub getIdenLabel()
         On Error Resume Next
 
         If Tab1.SelectedTab.TabIndex = 0 Then
@@ -279,7 +277,7 @@ Partial Public Class LabelMaker
             DataGridView4.Columns.Item(4).Visible = False
         End If
 
-    End Function
+    End Sub
 
     ''' <summary>
     ''' A new connection is built per call, and Fill opens and closes it itself. Statements that
@@ -313,11 +311,10 @@ Partial Public Class LabelMaker
     End Sub
 
     Private Sub TextBox3_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox3.KeyUp
-        Dim str1, str2, str3 As String, ss As Boolean
+        Dim str1, str2 As String
         str1 = Me.TextBox3.Text
         ' Auto-formats typed dates as yyyy-mm-dd. After four digits a dash is added.
         If str1.Length = 4 Then
-            str3 = str1
             If IsNumeric(str1.Substring(0, 4)) Then
                 Me.TextBox3.Text = str1 + "-"
                 Me.TextBox3.SelectionStart = 5
@@ -326,8 +323,7 @@ Partial Public Class LabelMaker
         ' A single month digit from 2 to 9 is zero-padded, e.g. "2024-5" becomes "2024-05-". A 1
         ' is left alone because it may start 10 to 12.
         If str1.Length = 6 Then
-            ss = IsNumeric(str1.Substring(5, 1))
-            If ss = True Then
+            If IsNumeric(str1.Substring(5, 1)) Then
                 str2 = str1.Substring(5, 1)
                 If str2 > 1 And str2 < 10 Then
                     str1 = Microsoft.VisualBasic.Left(str1, 5) + "0" + str2
@@ -458,36 +454,27 @@ Partial Public Class LabelMaker
     End Sub
 
     Private Sub TextBox33_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox33.TextChanged
-        ' t1 keeps the trimmed heading, and the label gives a live preview of it.
-        If Trim(TextBox33.Text) <> t1 Then t1 = Trim(TextBox33.Text)
+        ' The label gives a live preview of the trimmed heading.
         Me.Label38.Text = Trim(TextBox33.Text)
     End Sub
 
     Private Sub TextBox32_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox32.TextChanged
-        If Trim(TextBox32.Text) <> t2 Then t2 = Trim(TextBox32.Text)
         Me.Label39.Text = Trim(TextBox32.Text)
     End Sub
 
     Public Function GetExcelTableNames(ByVal fn As String) As String
 
-        Dim xlsTables As System.Collections.ArrayList
-        xlsTables = New System.Collections.ArrayList
-        With xlsTables
+        Dim dt As DataTable
+        Dim strConn As String
+        strConn = "Provider=Microsoft.Jet.OLEDB.4.0" + ";" + "Data Source=" + fn + ";" + "Extended Properties=Excel 12.0;"
+        Dim connExcel As New OleDb.OleDbConnection
+        connExcel.ConnectionString = strConn
+        connExcel.Open()
+        dt = connExcel.GetOleDbSchemaTable(OleDb.OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
+        connExcel.Close()
 
-            Dim dt As DataTable
-            dt = New DataTable
-            Dim strConn As String
-            strConn = "Provider=Microsoft.Jet.OLEDB.4.0" + ";" + "Data Source=" + fn + ";" + "Extended Properties=Excel 12.0;"
-            Dim connExcel As New OleDb.OleDbConnection
-            connExcel.ConnectionString = strConn
-            connExcel.Open()
-            dt = connExcel.GetOleDbSchemaTable(OleDb.OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "TABLE"})
-            connExcel.Close()
-
-            ' Column 2 of the schema table is TABLE_NAME, so this returns the first sheet's name.
-            Return dt.Rows(0)(2)
-
-        End With
+        ' Column 2 of the schema table is TABLE_NAME, so this returns the first sheet's name.
+        Return dt.Rows(0)(2)
     End Function
 
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
@@ -502,7 +489,6 @@ Partial Public Class LabelMaker
             Dim xlWorkSheet As Excel.Worksheet
             Dim irow, icol As Integer
             xlApp = New Excel.ApplicationClass
-            xlWorkSheet = New Excel.Worksheet
 
             xlWorkBook = xlApp.Workbooks.Open(collFileName)
             xlApp.Visible = False

@@ -68,9 +68,6 @@ Namespace Global.Microsoft.Office.Interop.Excel
     Public Class Worksheet
         Private ReadOnly sheet As ISheet
 
-        Public Sub New()
-        End Sub
-
         Friend Sub New(ByVal sheet As ISheet)
             Me.sheet = sheet
         End Sub
