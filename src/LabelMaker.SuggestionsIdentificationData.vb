@@ -65,7 +65,7 @@ Partial Public Class LabelMaker
 
     Private Sub TextBox65_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox65.KeyPress
         ' Enter moves on to TextBox66. Here only the Down arrow enters the suggestion list.
-        If e.KeyChar = ChrW(13) Then TextBox66.Focus()
+        If e.KeyChar = ControlChars.Cr Then TextBox66.Focus()
     End Sub
 
     Private Sub TextBox65_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TextBox65.KeyDown
@@ -103,7 +103,7 @@ Partial Public Class LabelMaker
     End Sub
 
     Private Sub TextBox59_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox59.KeyPress
-        If e.KeyChar = ChrW(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             ' Into the suggestions while they show, else on to the next field.
             If ListBox6.Visible Then
                 ListBox6.Focus()
@@ -148,7 +148,7 @@ Partial Public Class LabelMaker
     End Sub
 
     Private Sub TextBox27_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox27.KeyPress
-        If e.KeyChar = ChrW(13) And ListBox1.Visible Then
+        If e.KeyChar = ControlChars.Cr And ListBox1.Visible Then
             ListBox1.Focus()
             ListBox1.SelectedIndex = 0
         End If
