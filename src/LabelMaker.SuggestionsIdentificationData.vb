@@ -313,6 +313,8 @@ Partial Public Class LabelMaker
     End Sub
 
     Private Sub ShowIden()
+        ' Unbinding first lets the grid take the columns that ChooseIden added after an earlier binding.
+        DataGridView5.DataSource = Nothing
         DataGridView5.DataSource = dtIden
         ' Button21 reads this count and refuses to print while it is "0".
         Label37.Text = DataGridView5.RowCount

@@ -171,6 +171,8 @@ Partial Public Class LabelMaker
     End Sub
 
     Private Sub ShowCollC()
+        ' Unbinding first lets the grid take the columns that ChooseColl added after an earlier binding.
+        DataGridView3.DataSource = Nothing
         DataGridView3.DataSource = dtCollC
         Label21.Text = dtCollC.Rows.Count
     End Sub

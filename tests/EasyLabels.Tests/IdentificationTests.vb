@@ -83,6 +83,8 @@ Public Class IdentificationTests
     <Fact>
     Public Sub ChoosingFillsThePrintListAndReselectingEmptiesIt()
         Using s As Session = Sample()
+            ' 重选 first binds the list before it has columns.
+            s.Click("Button22")
             s.SelectRow("DataGridView4", 1)
             s.Click("Button6")
             Assert.Equal({"Rosa chinensis"}, s.Column("DataGridView5"))

@@ -31,6 +31,8 @@ Public Class PrintingTests
     <Fact>
     Public Sub ChoosingAddsEachRecordOnceAndRemovesOrClearsThem()
         Using s As Session = Sample()
+            ' 重选 first binds the list before it has columns.
+            s.Click("Button2")
             s.Click("Button15")
             s.Click("Button10")
             s.Click("Button10")
