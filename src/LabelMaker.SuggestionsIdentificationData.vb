@@ -391,7 +391,7 @@ Partial Public Class LabelMaker
                 ' Each of the first three header cells must be one of the three field names, not
                 ' taken by an earlier cell. The column list follows the sheet's own order, so the
                 ' values of each row line up with it.
-                If InStr(",学名,鉴定人,鉴定日期,", "," & Trim(xlWorkSheet.Cells(1, cl).value) & ",") > 0 And InStr(sql0 & ",", "," & Trim(xlWorkSheet.Cells(1, cl).value) & ",") = 0 Then
+                If IsFreeField("学名,鉴定人,鉴定日期", sql0, xlWorkSheet.Cells(1, cl).value) Then
                     sql0 = sql0 & "," & xlWorkSheet.Cells(1, cl).value
 
                 Else

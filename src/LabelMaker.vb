@@ -60,6 +60,15 @@ Partial Public Class LabelMaker
         Return dbQuery("select count(*) from " & table & " where " & column & "=?", name).Rows(0)(0) = 0
     End Function
 
+    ''' <summary>
+    ''' True when the header is a whole name of the comma-separated fields and not yet in taken, the
+    ''' comma-led column list that an import builds.
+    ''' </summary>
+    Private Function IsFreeField(ByVal fields As String, ByVal taken As String, ByVal header As Object) As Boolean
+        Dim name As String = "," & Trim(header) & ","
+        Return InStr("," & fields & ",", name) > 0 And InStr(taken & ",", name) = 0
+    End Function
+
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         On Error Resume Next
         ' Label21 holds the number of selected labels, so "0" means nothing to print.
@@ -507,7 +516,7 @@ Partial Public Class LabelMaker
             ' that are not a whole field name, blank ones included, or that repeat an earlier one
             ' are skipped.
             For i As Integer = 1 To icol
-                If InStr(",采集人,采集号,采集日期,产地,生境,海拔,经纬度,科名,学名,俗名,习性,标本份数,备注,", "," & Trim(xlWorkSheet.Cells(1, i).value) & ",") > 0 And InStr(strTitle & ",", "," & Trim(xlWorkSheet.Cells(1, i).value) & ",") = 0 Then
+                If IsFreeField("采集人,采集号,采集日期,产地,生境,海拔,经纬度,科名,学名,俗名,习性,标本份数,备注", strTitle, xlWorkSheet.Cells(1, i).value) Then
                     strTitle += "," + xlWorkSheet.Cells(1, i).value
                     ' j remembers which import position holds the copies count. It stays 0 when
                     ' that column is absent, and since positions start at 1 no value is then

@@ -31,6 +31,10 @@ Public Class DataTests
             s.Click("Button26", s.Workbook("wrong.xls", {"学名", "鉴定者", "鉴定日期"}, {"Abies fabri", "赵六", "2024-06-01"}))
             s.Click("Button27")
             Assert.Equal({"字段名[鉴定者]不正确无法导入"}, s.Messages)
+            ' A header that an earlier cell has taken is refused too.
+            s.Click("Button26", s.Workbook("twice.xls", {"学名", "学名", "鉴定日期"}, {"Abies fabri", "赵六", "2024-06-01"}))
+            s.Click("Button27")
+            Assert.Equal("字段名[学名]不正确无法导入", s.Messages.Last())
             Assert.Equal(0, s.Query("select count(*) from iden").Rows(0)(0))
             s.Click("Button26", s.Workbook("iden.xls", {"鉴定人", "学名", "鉴定日期"}, {"赵六", "Abies fabri", "2024-06-01"}))
             s.Click("Button27")
